@@ -1,0 +1,3 @@
+Public Class frmAccessControl
+
+End Class

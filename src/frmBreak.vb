@@ -1,0 +1,3 @@
+Public Class frmBreak
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmGoogle
+
+End Class

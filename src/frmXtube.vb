@@ -1,0 +1,3 @@
+Public Class frmXtube
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmYouTube
+
+End Class

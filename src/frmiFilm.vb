@@ -1,0 +1,3 @@
+Public Class frmiFilm
+
+End Class
