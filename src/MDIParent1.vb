@@ -80,9 +80,12 @@ Public Class MDIParent1
 
         ' START THE SEARCH MARKERS
         StartMark = "player2.swf?video_id"
-        ' If the marker is absent, InStr returns 0 and Mid$ raises ArgumentException on the zero
-        ' start.
+        ' A page without the marker holds no video, and Mid$ takes no zero start: say so and stop.
         PosSt = InStr(FullText, StartMark, CompareMethod.Text)
+        If PosSt = 0 Then
+            MsgBox("Load URL before clicking download button")
+            Exit Sub
+        End If
         ' Restarts the text at the marker so the comma found next is the first one after it, not
         ' an earlier one on the page.
         FullText = Mid$(frmYouTube.WebBrowser1.DocumentText.ToString, PosSt)
@@ -151,8 +154,12 @@ Public Class MDIParent1
 
         ' Skips the 15-character marker plus two more characters, and stops two characters before
         ' the next marker. With PosStart = 500 and PosEnd = 540, the name runs from 517 for 21
-        ' characters. sGlobalContentID must come after sGlobalFileName, or the length goes
-        ' negative and Mid$ throws.
+        ' characters. A page without both markers, in that order, would give Mid$ a negative
+        ' length: it holds no video, so say so and stop.
+        If PosStart = 0 Or PosEnd < PosStart + 19 Then
+            MsgBox("Load URL before clicking download button")
+            Exit Sub
+        End If
         FileName = Mid$(FullText, PosStart + 17, PosEnd - 2 - (PosStart + 17))
         FileName = FileName & ".flv"
 
@@ -162,6 +169,10 @@ Public Class MDIParent1
 
         ' Same pattern as the file name: 22-character marker plus two, ending two characters
         ' before sGlobalContentUrl.
+        If PosStart = 0 Or PosEnd < PosStart + 26 Then
+            MsgBox("Load URL before clicking download button")
+            Exit Sub
+        End If
         FullPath = Mid$(FullText, PosStart + 24, PosEnd - 2 - (PosStart + 24))
         FullPath = FullPath & "/"
 
@@ -170,6 +181,10 @@ Public Class MDIParent1
         PosEnd = InStr(FullText, "'+sGlobalContentFilePath+'/'+sGlobalFileName+'.flv'", CompareMethod.Text)
         ' The marker is 27 characters, so this keeps the literal text between it and the
         ' concatenation that follows.
+        If PosStart = 0 Or PosEnd < PosStart + 27 Then
+            MsgBox("Load URL before clicking download button")
+            Exit Sub
+        End If
         EndMark = Mid$(FullText, PosStart + 27, PosEnd - (PosStart + 27))
         frmBreak.Close()
         ' Joins the pieces in the same order as the page's own script: base, file path, a slash,
@@ -206,8 +221,12 @@ Public Class MDIParent1
         PosEnd2 = InStr(FullText, EndMark, CompareMethod.Text)
         PosEnd = InStr(FullText, RemoveMark2, CompareMethod.Text)
 
-        ' Each marker is 3 characters, so + 3 skips it. The markers must appear in the order &a=,
-        ' &b=, &s=, or a length goes negative and Mid$ throws.
+        ' Each marker is 3 characters, so + 3 skips it. An address without the markers &a=, &b=,
+        ' &s=, in that order, would give Mid$ a negative length: it holds no video, so say so.
+        If PosSt = 0 Or PosEnd1 < PosSt + 3 Or PosEnd2 < PosEnd1 + 3 Then
+            MsgBox("Load URL before clicking download button")
+            Exit Sub
+        End If
         TrimStart = Mid$(FullText, PosSt + 3, PosEnd1 - PosSt - 3)
         TrimEnd = Mid$(FullText, PosEnd1 + 3, PosEnd2 - PosEnd1 - 3)
         ' Keeps the address up to and including the slash before watch.php.

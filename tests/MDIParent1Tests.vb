@@ -58,6 +58,35 @@ Public Class MDIParent1Tests
                   "http://www.xtube.com/watch.php?v=k3&a=ab12&b=cd34&s=9", "http://www.xtube.com//videos/ab12/cd34.flv", "cd34.flv")
     End Sub
 
+    <Fact>
+    Public Sub GetVideoSaysSoOnAPageWithoutVideo()
+        Main.YouTubeToolStripMenuItem.Enabled = True
+        Main.XTubeToolStripMenuItem.Enabled = True
+        SaysNoVideo(Main.ActivateSiteToolStripMenuItem1, Main.GetVideoToolStripMenuItem1, Function() Forms.frmYouTube)
+        SaysNoVideo(Main.ActivateSiteToolStripMenuItem3, Main.GetVideoToolStripMenuItem3, Function() Forms.frmBreak)
+        SaysNoVideo(Main.ActivateSiteToolStripMenuItem4, Main.GetVideoToolStripMenuItem4, Function() Forms.frmXtube)
+    End Sub
+
+    ' On the home page Get Video finds no video: a message box says so (closed here as a user
+    ' would) and the window stays.
+    Private Sub SaysNoVideo(ByVal activate As ToolStripMenuItem, ByVal getVideo As ToolStripMenuItem, ByVal window As Func(Of Form))
+        activate.PerformClick()
+        Dim box As Form = Nothing
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub()
+                                        Dim shown As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                                        If shown IsNot Nothing Then
+                                            box = shown
+                                            shown.Close()
+                                        End If
+                                    End Sub
+            closer.Start()
+            getVideo.PerformClick()
+        End Using
+        Assert.NotNull(box)
+        Assert.True(window().Visible)
+    End Sub
+
     ' Activate Site opens the site's window on its home page. Browsed to a video page, Get Video
     ' closes it and sends the browser of the form's default instance to the video, which comes down.
     Private Sub GetsVideo(ByVal activate As ToolStripMenuItem, ByVal getVideo As ToolStripMenuItem, ByVal browser As Func(Of WebBrowser),

@@ -90,7 +90,7 @@ Namespace Mono.WebKit
                 Dim name As String = client.ResponseHeaders("Content-Disposition")
                 name = If(name Is Nothing, Path.GetFileName(New Uri(url).AbsolutePath), New Mime.ContentDisposition(name).FileName)
                 File.WriteAllBytes(name, data)
-                Show(url, Nothing)
+                Show(url, "")
             Catch ex As Exception
                 Show(url, "<html><body>" & url & " could not be loaded: " & ex.Message & "</body></html>")
             End Try
