@@ -75,7 +75,7 @@ Public Class MDIParent1
         Dim VidID As String
 
         ' PULL DOWN THE HTML FROM THE OPEN WINDOW
-        FullText = frmYouTube.WebBrowser1.DocumentText.ToString
+        FullText = frmYouTube.WebBrowser1.DocumentText
         EndLen = Len(FullText)
 
         ' START THE SEARCH MARKERS
@@ -88,13 +88,13 @@ Public Class MDIParent1
         End If
         ' Restarts the text at the marker so the comma found next is the first one after it, not
         ' an earlier one on the page.
-        FullText = Mid$(frmYouTube.WebBrowser1.DocumentText.ToString, PosSt)
+        FullText = Mid$(frmYouTube.WebBrowser1.DocumentText, PosSt)
         EndMark = ","
         PosEnd = InStr(FullText, EndMark, CompareMethod.Text)
         PosEnd = PosEnd + PosSt
         ' Reloads the whole page text because the positions below are counted from its start, not
         ' from the cut-down copy.
-        FullText = frmYouTube.WebBrowser1.DocumentText.ToString
+        FullText = frmYouTube.WebBrowser1.DocumentText
         EndLen = Len(FullText)
         ' The marker is 20 characters, so PosSt + 21 skips it and the '='. PosEnd sits one past
         ' the comma, so the length stops just before it. With PosSt = 100 and the comma 35th in
@@ -147,7 +147,7 @@ Public Class MDIParent1
         Dim StartMark, EndMark As String
 
 
-        FullText = frmBreak.WebBrowser1.DocumentText.ToString
+        FullText = frmBreak.WebBrowser1.DocumentText
         StartMark = "sGlobalFileName"
         PosStart = InStr(FullText, StartMark, CompareMethod.Text)
         PosEnd = InStr(FullText, "sGlobalContentID", CompareMethod.Text)
@@ -189,7 +189,7 @@ Public Class MDIParent1
         frmBreak.Close()
         ' Joins the pieces in the same order as the page's own script: base, file path, a slash,
         ' file name, then .flv.
-        frmBreak.WebBrowser1.Url = New Uri("" & EndMark & FullPath & FileName)
+        frmBreak.WebBrowser1.Url = New Uri(EndMark & FullPath & FileName)
 
     End Sub
 
@@ -232,7 +232,7 @@ Public Class MDIParent1
         ' Keeps the address up to and including the slash before watch.php.
         VidID = Mid$(FullText, 1, PosEnd)
         frmXtube.Close()
-        frmXtube.WebBrowser1.Url = New Uri("" & VidID & "/videos/" & TrimStart & "/" & TrimEnd & ".flv")
+        frmXtube.WebBrowser1.Url = New Uri(VidID & "/videos/" & TrimStart & "/" & TrimEnd & ".flv")
     End Sub
 
     ' ***********************************************************************************************************************
