@@ -71,12 +71,11 @@ Public Class MDIParent1
     ' ***********************************************************************************************************************
     Private Sub GetVideoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetVideoToolStripMenuItem1.Click
         Dim FullText, EndMark, StartMark As String
-        Dim PosSt, PosEnd, EndLen As Long
+        Dim PosSt, PosEnd As Long
         Dim VidID As String
 
         ' PULL DOWN THE HTML FROM THE OPEN WINDOW
         FullText = frmYouTube.WebBrowser1.DocumentText
-        EndLen = Len(FullText)
 
         ' START THE SEARCH MARKERS
         StartMark = "player2.swf?video_id"
@@ -95,7 +94,6 @@ Public Class MDIParent1
         ' Reloads the whole page text because the positions below are counted from its start, not
         ' from the cut-down copy.
         FullText = frmYouTube.WebBrowser1.DocumentText
-        EndLen = Len(FullText)
         ' The marker is 20 characters, so PosSt + 21 skips it and the '='. PosEnd sits one past
         ' the comma, so the length stops just before it. With PosSt = 100 and the comma 35th in
         ' the cut text, PosEnd = 135 and the ID runs from 121 for 13 characters.
