@@ -142,7 +142,7 @@ Public Class MDIParent1
         Dim FullText, FileName As String
         Dim FullPath As String
         Dim PosStart, PosEnd As Long
-        Dim StartMark, EndMark As String
+        Dim StartMark, BaseUrl As String
 
 
         FullText = frmBreak.WebBrowser1.DocumentText
@@ -183,11 +183,11 @@ Public Class MDIParent1
             MsgBox("Load URL before clicking download button")
             Exit Sub
         End If
-        EndMark = Mid$(FullText, PosStart + 27, PosEnd - (PosStart + 27))
+        BaseUrl = Mid$(FullText, PosStart + 27, PosEnd - (PosStart + 27))
         frmBreak.Close()
         ' Joins the pieces in the same order as the page's own script: base, file path, a slash,
         ' file name, then .flv.
-        frmBreak.WebBrowser1.Url = New Uri(EndMark & FullPath & FileName)
+        frmBreak.WebBrowser1.Url = New Uri(BaseUrl & FullPath & FileName)
 
     End Sub
 
@@ -205,7 +205,7 @@ Public Class MDIParent1
     Private Sub GetVideoToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetVideoToolStripMenuItem4.Click
         Dim FullText, EndMark, StartMark, RemoveMark2, RemoveMark1 As String
         Dim PosSt, PosEnd, PosEnd1, PosEnd2 As Long
-        Dim VidID, TrimStart, TrimEnd As String
+        Dim SiteUrl, TrimStart, TrimEnd As String
 
         FullText = frmXtube.WebBrowser1.Url.OriginalString
 
@@ -228,9 +228,9 @@ Public Class MDIParent1
         TrimStart = Mid$(FullText, PosSt + 3, PosEnd1 - PosSt - 3)
         TrimEnd = Mid$(FullText, PosEnd1 + 3, PosEnd2 - PosEnd1 - 3)
         ' Keeps the address up to and including the slash before watch.php.
-        VidID = Mid$(FullText, 1, PosEnd)
+        SiteUrl = Mid$(FullText, 1, PosEnd)
         frmXtube.Close()
-        frmXtube.WebBrowser1.Url = New Uri(VidID & "/videos/" & TrimStart & "/" & TrimEnd & ".flv")
+        frmXtube.WebBrowser1.Url = New Uri(SiteUrl & "/videos/" & TrimStart & "/" & TrimEnd & ".flv")
     End Sub
 
     ' ***********************************************************************************************************************
